@@ -380,7 +380,7 @@ arretDemande:
 
                     cheminFichier = texteType & atelier.File1.Items(j).ToString
                     On Error Resume Next
-                    FichierLarge = New Bitmap(cheminFichier)
+                    FichierLarge = New Bitmap(Replace(cheminFichier, "\", IO.Path.DirectorySeparatorChar))
                     If Err.Number = 5 Then
                         atelier.ListErreurs.Items.Add(atelier.File1.Items(j).ToString)
                         Resume Next
@@ -691,7 +691,7 @@ erreurEcriture:
         FileClose(1)
     End Sub
     Public Sub afficherMiniature(ByVal fichier As String, ByVal tailleMax As Integer)
-        atelier.PictureBox1.Image = Image.FromFile(fichier)
+        atelier.PictureBox1.Image = Image.FromFile(Replace(fichier, "\", IO.Path.DirectorySeparatorChar))
         Dim larg As Integer
         Dim haut As Integer
         larg = atelier.PictureBox1.Image.Width

@@ -28,7 +28,7 @@ Partial Class atelier
         If FolderBrowserDialog1.SelectedPath <> "" Then
             ' The trailing "\" lets later code append file names directly, as with "errorLog.txt"
             ' below.
-            CheminProjet.Text = FolderBrowserDialog1.SelectedPath & "\"
+            CheminProjet.Text = Replace(FolderBrowserDialog1.SelectedPath, "/", "\") & "\"
             ' Quand un chemin de répertoire existe on démande le nom de la page créée
             NomPage.Text = InputBox(langue.Message13, langue.Message14, langue.Message15)
             ' An empty name, including a cancelled prompt, leaves the page and preference commands
@@ -113,7 +113,7 @@ Partial Class atelier
     Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
         Call FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
         'déclaré comme variable globale dans WindowsForm 
-        userFolder.Text = FolderBrowserDialog1.SelectedPath & "\"
+        userFolder.Text = Replace(FolderBrowserDialog1.SelectedPath, "/", "\") & "\"
 
 
         If userFolder.Text = "" Then

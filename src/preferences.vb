@@ -160,7 +160,7 @@ Public Class preferences
             Dim chemin As String
             ' Removing the file name from the full path leaves its folder, with its trailing
             ' backslash.
-            chemin = Replace(atelier.OpenFileDialog1.FileName, atelier.OpenFileDialog1.SafeFileName, "")
+            chemin = Replace(Replace(atelier.OpenFileDialog1.FileName, "/", "\"), atelier.OpenFileDialog1.SafeFileName, "")
             chemin = LienPage(chemin, atelier.CheminProjet.Text)
             chemin = chemin & atelier.OpenFileDialog1.SafeFileName
             Return chemin
@@ -180,15 +180,15 @@ Public Class preferences
         Dim resultat, s, caractere As String
         Dim i, niveau, longt As Integer
         resultat = ""
-        If Left(Page, Len(Page)) = atelier.CheminProjet.Text Then
+        If Microsoft.VisualBasic.Left(Page, Len(Page)) = atelier.CheminProjet.Text Then
             ' If chemin does not occur in Page, every backslash of Page is counted.
             s = Replace(Page, chemin, "")
             niveau = 0
             longt = s.Length
             For i = 0 To longt - 1
-                caractere = Left(s, 1)
+                caractere = Microsoft.VisualBasic.Left(s, 1)
                 If caractere = "\" Then niveau = niveau + 1
-                s = Right(s, s.Length - 1)
+                s = Microsoft.VisualBasic.Right(s, s.Length - 1)
             Next i
 
             For i = 0 To niveau - 1
@@ -209,7 +209,7 @@ Public Class preferences
     Public Function LienRepertoire(ByVal cheminDuProjet As String, ByVal cheminDuRépertoire As String) As String
         Dim resultat As String = ""
         Dim i, niveau As Integer
-        If Left(cheminDuRépertoire, 2) = Left(cheminDuProjet, 2) Then
+        If Microsoft.VisualBasic.Left(cheminDuRépertoire, 2) = Microsoft.VisualBasic.Left(cheminDuProjet, 2) Then
             Dim cRHabituel, cRBackslash As String
             Dim cPHabituel, cPBackslash As String
             cRHabituel = ""
@@ -217,14 +217,14 @@ Public Class preferences
             ' Strips the shared leading components one backslash-terminated segment at a time. It
             ' stops at the first segment that differs on either path.
             For i = 1 To Math.Max(cheminDuProjet.Length, cheminDuRépertoire.Length)
-                cRHabituel = Left(cheminDuRépertoire, i)
-                cRBackslash = Right(cRHabituel, 1)
-                cPHabituel = Left(cheminDuProjet, i)
-                cPBackslash = Right(cPHabituel, 1)
+                cRHabituel = Microsoft.VisualBasic.Left(cheminDuRépertoire, i)
+                cRBackslash = Microsoft.VisualBasic.Right(cRHabituel, 1)
+                cPHabituel = Microsoft.VisualBasic.Left(cheminDuProjet, i)
+                cPBackslash = Microsoft.VisualBasic.Right(cPHabituel, 1)
                 If cRBackslash = "\" Or cPBackslash = "\" Then
                     If cRHabituel = cPHabituel Then ' Les 2 chemins sont identiques jusqu'à ce niveau
-                        cheminDuRépertoire = Right(cheminDuRépertoire, cheminDuRépertoire.Length - cRHabituel.Length) 'On supprime le début du chemin relatif, identique au chemin du projet
-                        cheminDuProjet = Right(cheminDuProjet, cheminDuProjet.Length - cPHabituel.Length)
+                        cheminDuRépertoire = Microsoft.VisualBasic.Right(cheminDuRépertoire, cheminDuRépertoire.Length - cRHabituel.Length) 'On supprime le début du chemin relatif, identique au chemin du projet
+                        cheminDuProjet = Microsoft.VisualBasic.Right(cheminDuProjet, cheminDuProjet.Length - cPHabituel.Length)
                         cRHabituel = ""
                         cPHabituel = ""
                         i = 1
@@ -237,9 +237,9 @@ Public Class preferences
             Dim référal As String = "\" & cheminDuProjet
             niveau = 0
             For i = 0 To référal.Length - 1
-                cRBackslash = Left(référal, 1)
+                cRBackslash = Microsoft.VisualBasic.Left(référal, 1)
                 If cRBackslash = "\" Then niveau = niveau + 1
-                référal = Right(référal, référal.Length - 1)
+                référal = Microsoft.VisualBasic.Right(référal, référal.Length - 1)
             Next i
 
             For i = 0 To niveau - 2
