@@ -68,19 +68,26 @@ arretDemande:
         ' files on 3 pages gives 33.
         indexFichiers = atelier.ListFichiers.Items.Count / NbPages
 
+        ' Entries left by an earlier run would split this run's directory index.
+        Array.Clear(RepFinPages, 0, RepFinPages.Length)
         If NbPages <> 0 Then
             For i = 0 To NbPages - 2
+                ' The page count may have shrunk in an earlier pass.
+                If i >= NbPages Then Exit For
                 '//////// on a le nombre de pages ////////
                 If i = 0 Then
                     IndexPages(i) = indexFichiers
                 Else
                     IndexPages(i) = IndexPages(i - 1) + indexFichiers
                 End If
+                ' A page that would start past the last file leaves this one the last.
+                If IndexPages(i) >= atelier.ListFichiers.Items.Count - 1 Then NbPages = i + 1 : Exit For
                 'chercher le nom du répertoire suivant ou arreter le script
                 nomFichier = atelier.ListFichiers.Items(IndexPages(i))
                 nomRepEnCours = Rechercher_chemin(nomFichier)
                 nomFichier = atelier.ListFichiers.Items(IndexPages(i) + 1)
-                If nomRepEnCours = Rechercher_chemin(nomFichier) Then
+                nomRepSuivant = Rechercher_chemin(nomFichier)
+                If nomRepEnCours = nomRepSuivant Then
                     ' This moves the page boundary forward to the last file of the current
                     ' directory, so a directory is never split across two pages. If the next file
                     ' is already in another directory, the boundary stays where it is.
@@ -96,17 +103,18 @@ arretDemande:
                         Else
                             ' The end of the list was reached while still in the same directory,
                             ' so every remaining file belongs to this page and the page count
-                            ' shrinks to i + 1.
+                            ' shrinks to i + 1, with no directory starting a next page.
                             NbPages = i + 1
+                            nomRepSuivant = ""
                             Exit For
 
                         End If
                     Next
                     IndexPages(i) = indexExtreme - 1
-                    ' This records the directory (with a trailing backslash) that starts the next
-                    ' page. faireSommaire looks for it to split the directory index.
-                    RepFinPages(i) = nomRepSuivant
                 End If
+                ' This records the directory (with a trailing backslash) that starts the next
+                ' page. faireSommaire looks for it to split the directory index.
+                RepFinPages(i) = nomRepSuivant
             Next
 
         End If

@@ -418,7 +418,6 @@ Partial Class atelier
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         '
         'EN
         '

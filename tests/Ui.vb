@@ -92,6 +92,7 @@ Module Ui
             Dim dossier = Path.GetDirectoryName(Path.Combine(racine, photo))
             Dim nom = Path.GetFileName(photo)
             Dim miniature = {Path.Combine(dossier, "Miniatures"), Path.Combine(racine, "Miniatures"), Path.Combine(racine, "vignettes"), dossier}(choix - 1)
+            Directory.CreateDirectory(dossier)
             Directory.CreateDirectory(miniature)
             Using image As New Bitmap(300, 200)
                 image.Save(Path.Combine(dossier, nom), Imaging.ImageFormat.Png)
