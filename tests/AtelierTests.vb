@@ -63,9 +63,8 @@ Public Class AtelierTests
     <InlineData(4, "vacances/smallv1.jpg")>
     Public Sub MakePageLinksEachPhotoToItsThumbnail(ByVal choix As Integer, ByVal miniature As String)
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   Dim racine = Arbre(choix)
-                   NouveauProjet(racine)
+                   Dim racine = Projet(choix)
+                   Dim fenetre = Forms.atelier
                    Select Case choix
                        Case 1 : fenetre.RadioButton1.PerformClick()
                        Case 3
@@ -94,11 +93,10 @@ Public Class AtelierTests
     <Fact>
     Public Sub MakePageListsAMissingThumbnailAsAnError()
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   Dim racine = Arbre(2)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    File.Delete(Path.Combine(racine, "Miniatures", "v2.jpg"))
                    File.WriteAllText(Path.Combine(racine, "Miniatures", "v3.jpg"), "pas une image")
-                   NouveauProjet(racine)
                    FairePage()
                    Assert.Equal({"v2.jpg", "v3.jpg", langue.Message17}, fenetre.ListErreurs.Items.Cast(Of String))
                    Assert.True(fenetre.ListErreurs.Visible)
@@ -109,21 +107,21 @@ Public Class AtelierTests
     ''' <summary>With 1 MB a page, the thumbnails (5 x 480 kB) give two pages. The page split
     ''' moves forward to the end of a folder (vacances), stays at a folder change (v3 gone) and
     ''' gives one page when the end of the list is reached (p1 gone); three pages (5 x 624 kB)
-    ''' give two when the first page takes vacances whole.</summary>
+    ''' give two when the first page takes vacances whole, and one (3 x 1 MB) when it takes
+    ''' every photo.</summary>
     <Theory>
     <InlineData("", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg|vacances/plage/p1.jpg")>
     <InlineData("vacances/v3.jpg", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg|vacances/plage/p1.jpg")>
     <InlineData("vacances/plage/p1.jpg", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg")>
     <InlineData("", 1300, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg|vacances/plage/p1.jpg")>
+    <InlineData("noel/n1.png vacances/plage/p1.jpg", 2100, "vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg")>
     Public Sub HeavyThumbnailsSplitThePagesBetweenFolders(ByVal retire As String, ByVal hauteur As Integer, ByVal pages As String)
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   Dim racine = Arbre(2, hauteur)
-                   If retire <> "" Then
-                       File.Delete(Path.Combine(racine, retire))
-                       File.Delete(Path.Combine(racine, "Miniatures", Path.GetFileName(retire)))
-                   End If
-                   NouveauProjet(racine)
+                   Dim racine = Projet(2, hauteur)
+                   For Each photo In retire.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+                       File.Delete(Path.Combine(racine, photo))
+                       File.Delete(Path.Combine(racine, "Miniatures", Path.GetFileName(photo)))
+                   Next
                    Forms.preferences.poidsMax.Text = "1"
                    Dim vus = FairePage()
                    Dim attendues = pages.Split("|"c)
@@ -148,9 +146,8 @@ Public Class AtelierTests
     <Fact>
     Public Sub EmergencyStopEndsTheRunWithNoPage()
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   Dim racine = Arbre(2)
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    AddHandler fenetre.operation.TextChanged, Sub() If fenetre.operation.Text = langue.Message16 Then fenetre.arretUrgence.PerformClick()
                    Assert.Equal({langue.Message28}, FairePage())
                    Assert.False(File.Exists(Path.Combine(racine, "album_0.htm")))
@@ -160,9 +157,8 @@ Public Class AtelierTests
     <Fact>
     Public Sub ErrorListShowsHidesAndGoesIntoErrorLog()
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   Dim racine = Arbre(2)
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    fenetre.ListErreurs.Items.AddRange({"v2.jpg", langue.Message17})
                    fenetre.displayErrors.PerformClick()
                    Assert.True(fenetre.ListErreurs.Visible)
@@ -178,8 +174,8 @@ Public Class AtelierTests
     <Fact>
     Public Sub ThumbnailLocationRefusesOtherDriveAndEmptyPrefix()
         Lancer(Sub()
-                   Dim fenetre = Demarrer()
-                   NouveauProjet(Arbre(2))
+                   Projet()
+                   Dim fenetre = Forms.atelier
                    fenetre.RadioButton1.PerformClick()
                    fenetre.FolderBrowserDialog1.SelectedPath = "/proc"
                    Dim vus = Repondre()

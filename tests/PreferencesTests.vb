@@ -20,9 +20,7 @@ Public Class PreferencesTests
     <InlineData("SetBronze")>
     Public Sub ColourSetsColourTheBody(ByVal jeu As String)
         Lancer(Sub()
-                   Dim racine = Arbre(2)
-                   Demarrer()
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
                    Dim p = Forms.preferences
                    Cliquer(p.Controls.Find(jeu, True).Single())
                    Assert.Equal({p.Background.BackColor, p.Texte.BackColor}, {p.SetUser.BackColor, p.SetUser.ForeColor})
@@ -34,9 +32,7 @@ Public Class PreferencesTests
     <Fact>
     Public Sub OwnColourFollowsTheColourDialog()
         Lancer(Sub()
-                   Dim racine = Arbre(2)
-                   Demarrer()
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
                    Dim p = Forms.preferences
                    Dim rouge = 5
                    For Each pastille In {p.Background, p.Texte, p.Lien, p.LienVisité}
@@ -55,9 +51,8 @@ Public Class PreferencesTests
     <Fact>
     Public Sub TitleAndIndexLinkTopEachPage()
         Lancer(Sub()
-                   Dim racine = Arbre(2)
-                   Dim fenetre = Demarrer()
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    Dim p = Forms.preferences
                    fenetre.getPreferences.PerformClick()
                    p.CheckIndex.Checked = True
@@ -81,9 +76,8 @@ Public Class PreferencesTests
     <Fact>
     Public Sub CaptionsGiveTheFileNameOrTheTypedText()
         Lancer(Sub()
-                   Dim racine = Arbre(2)
-                   Dim fenetre = Demarrer()
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    Dim p = Forms.preferences
                    fenetre.getPreferences.PerformClick()
                    p.CheckNomFichier.PerformClick()
@@ -109,9 +103,8 @@ Public Class PreferencesTests
     <Fact>
     Public Sub CellsAndBordersShapeTheTableAndStayAfterOk()
         Lancer(Sub()
-                   Dim racine = Arbre(2)
-                   Dim fenetre = Demarrer()
-                   NouveauProjet(racine)
+                   Dim racine = Projet()
+                   Dim fenetre = Forms.atelier
                    Dim p = Forms.preferences
                    fenetre.getPreferences.PerformClick()
                    Assert.True(p.Visible)

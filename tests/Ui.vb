@@ -104,6 +104,14 @@ Module Ui
         Return racine
     End Function
 
+    ''' <summary>Starts the main window and makes a new project on a new tree (Arbre).</summary>
+    Function Projet(Optional ByVal choix As Integer = 2, Optional ByVal hauteur As Integer = 80) As String
+        Demarrer()
+        Dim racine = Arbre(choix, hauteur)
+        NouveauProjet(racine)
+        Return racine
+    End Function
+
     ''' <summary>New project on racine named nom, answering the folder dialog and the name.</summary>
     Function NouveauProjet(ByVal racine As String, Optional ByVal nom As String = "album") As List(Of String)
         Forms.atelier.FolderBrowserDialog1.SelectedPath = racine
