@@ -25,10 +25,11 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Dim disque As String = value.Replace("\"c, IO.Path.DirectorySeparatorChar)
                 If Not Directory.Exists(disque) Then Return
                 Dim noms As New List(Of String)
+                Dim motifs As String() = Pattern.ToLowerInvariant().Split(";"c)
                 For Each fichier As String In Directory.GetFiles(disque)
                     Dim nom As String = IO.Path.GetFileName(fichier)
-                    For Each motif As String In Pattern.Split(";"c)
-                        If nom.ToLowerInvariant() Like motif.Trim().ToLowerInvariant() Then
+                    For Each motif As String In motifs
+                        If nom.ToLowerInvariant() Like motif.Trim() Then
                             noms.Add(nom)
                             Exit For
                         End If
