@@ -92,7 +92,7 @@ arretDemande:
                     ' directory, so a directory is never split across two pages. If the next file
                     ' is already in another directory, the boundary stays where it is.
                     indexExtreme = IndexPages(i)
-                    For j = 0 To indexFichiers
+                    For j = 0 To atelier.ListFichiers.Items.Count
                         indexExtreme = indexExtreme + 1
                         If indexExtreme < atelier.ListFichiers.Items.Count Then
                             nomFichier = atelier.ListFichiers.Items(indexExtreme)
@@ -390,8 +390,10 @@ arretDemande:
                     On Error Resume Next
                     FichierLarge = New Bitmap(Replace(cheminFichier, "\", IO.Path.DirectorySeparatorChar))
                     If Err.Number = 5 Then
+                        ' The photo is left out of the pages, and its thumbnail out of the count.
                         atelier.ListErreurs.Items.Add(atelier.File1.Items(j).ToString)
-                        Resume Next
+                        On Error GoTo 0
+                        Continue For
                     End If
                     ' LargeurMax is the width of the widest thumbnail across the whole tree. It
                     ' sets how many cells fit in one row.
@@ -463,6 +465,7 @@ erreurAnalyse:
         Dim positions(200) As Short
         Dim dernierIndex As Short
         Dim chemin_depart As String
+        Dim finParcours As Boolean = False
         On Error GoTo erreurScan
         atelier.ListTemp.Items.Clear()
         nbPhotos = 0
@@ -492,7 +495,7 @@ erreurAnalyse:
                         ' The walk ends on returning to the project root. The root is accepted
                         ' with or without a trailing backslash.
                         If atelier.Dir2.Path & "\" = atelier.CheminProjet.Text Or atelier.Dir2.Path = atelier.CheminProjet.Text Then
-                            atelier.arretUrgent = True
+                            atelier.arretUrgent = True : finParcours = True
                         Else
                             dernierIndex = dernierIndex - 1
                             atelier.Dir2.Path = atelier.Dir2.DirList(-2)
@@ -504,7 +507,7 @@ erreurAnalyse:
                     positions(dernierIndex) = atelier.Dir2.DirListIndex
                     atelier.Dir2.Path = atelier.Dir2.DirList(atelier.Dir2.DirListIndex + 1)
                 Else
-                    atelier.arretUrgent = True
+                    atelier.arretUrgent = True : finParcours = True
                 End If
             Else
                 If dernierIndex < 200 Then
@@ -513,7 +516,7 @@ erreurAnalyse:
                     atelier.Dir2.Path = atelier.Dir2.DirList(atelier.Dir2.DirListIndex + 1)
                 Else
                     MsgBox(langue.Message02)
-                    atelier.arretUrgent = True
+                    atelier.arretUrgent = True : finParcours = True
                 End If
             End If
             Application.DoEvents()
@@ -522,9 +525,9 @@ erreurAnalyse:
 erreurScan:
         MsgBox(langue.Message03 & atelier.Dir2.Path)
 finScan:
-        ' arretUrgent doubles as the walk's exit flag. It is cleared here so that the check in
-        ' CreerArchive does not treat a finished walk as a stop.
-        atelier.arretUrgent = False
+        ' arretUrgent doubles as the walk's exit flag. It is cleared here only when the walk ended
+        ' by itself, so that the check in CreerArchive stops the run after a stop or an error.
+        atelier.arretUrgent = Not finParcours
         Application.DoEvents()
 
     End Sub
@@ -629,6 +632,7 @@ finScan:
         FileClose(1)
         Exit Sub
 erreurEcriture:
+        FileClose(1)
         MsgBox(langue.Message30 & orgFichier)
     End Sub
     Public Sub restaureOrganisation()

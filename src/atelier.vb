@@ -23,17 +23,18 @@ Partial Class atelier
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newProject.Click
-        Call FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
+        Dim reponse As DialogResult = FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
         'déclaré comme variable globale dans WindowsForm 
-        If FolderBrowserDialog1.SelectedPath <> "" Then
+        If reponse = DialogResult.OK And FolderBrowserDialog1.SelectedPath <> "" Then
             ' The trailing "\" lets later code append file names directly, as with "errorLog.txt"
             ' below.
             CheminProjet.Text = Replace(FolderBrowserDialog1.SelectedPath, "/", "\") & "\"
             ' Quand un chemin de répertoire existe on démande le nom de la page créée
-            NomPage.Text = InputBox(langue.Message13, langue.Message14, langue.Message15)
-            ' An empty name, including a cancelled prompt, leaves the page and preference commands
-            ' disabled.
-            If (NomPage.Text <> "") Then
+            Dim nom As String = InputBox(langue.Message13, langue.Message14, langue.Message15)
+            ' An empty name, including a cancelled prompt, keeps the name shown and leaves the page
+            ' and preference commands as they were: disabled for a first project.
+            If (nom <> "") Then
+                NomPage.Text = nom
                 preferences.SaisieNom.Text = NomPage.Text
                 preferences.NomFichier.Text = NomPage.Text & ".htm"
                 preferences.TextTitre.Text = NomPage.Text
@@ -81,8 +82,9 @@ Partial Class atelier
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changerNom.Click
         ' Quand un chemin de répertoire existe on démande le nom de la page créée
-        NomPage.Text = InputBox(langue.Message13, langue.Message14, langue.Message15)
-        If (NomPage.Text <> "") Then
+        Dim nom As String = InputBox(langue.Message13, langue.Message14, langue.Message15)
+        If (nom <> "") Then
+            NomPage.Text = nom
             ' Keep these three fields in step with the same assignments made for a new project.
             preferences.SaisieNom.Text = NomPage.Text
             preferences.NomFichier.Text = NomPage.Text & ".htm"
@@ -111,12 +113,12 @@ Partial Class atelier
     End Sub
 
     Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
-        Call FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
+        Dim reponse As DialogResult = FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
         'déclaré comme variable globale dans WindowsForm 
-        userFolder.Text = Replace(FolderBrowserDialog1.SelectedPath, "/", "\") & "\"
+        If reponse = DialogResult.OK Then userFolder.Text = Replace(FolderBrowserDialog1.SelectedPath, "/", "\") & "\"
 
 
-        If userFolder.Text = "" Then
+        If reponse <> DialogResult.OK Then
             MsgBox(langue.Message10)
             AtelierUtil.restaureOrganisation()
         Else

@@ -106,7 +106,7 @@ Public Class preferences
 
         LienVisité.BackColor = ColorTranslator.FromOle(RGB(170, 195, 170))
         CouleurLienVisité = "#aac3aa"
-        colorSet = "Or"
+        colorSet = "Bronze"
 
         SetUser.BackColor = Background.BackColor
         SetUser.ForeColor = Texte.BackColor
@@ -114,27 +114,27 @@ Public Class preferences
     End Sub
 
     Private Sub Background_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Background.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Background.BackColor = ColorDialog1.Color
         CouleurBackground = "#" + hexString(ColorDialog1.Color.R) + hexString(ColorDialog1.Color.G) + hexString(ColorDialog1.Color.B)
         SetUser.BackColor = Background.BackColor
     End Sub
 
     Private Sub Texte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Texte.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Texte.BackColor = ColorDialog1.Color
         CouleurTexte = "#" + hexString(ColorDialog1.Color.R) + hexString(ColorDialog1.Color.G) + hexString(ColorDialog1.Color.B)
         SetUser.ForeColor = Texte.BackColor
     End Sub
 
     Private Sub Lien_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lien.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Lien.BackColor = ColorDialog1.Color
         CouleurLien = "#" + hexString(ColorDialog1.Color.R) + hexString(ColorDialog1.Color.G) + hexString(ColorDialog1.Color.B)
     End Sub
 
     Private Sub LienVisité_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LienVisité.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         LienVisité.BackColor = ColorDialog1.Color
         CouleurLienVisité = "#" + hexString(ColorDialog1.Color.R) + hexString(ColorDialog1.Color.G) + hexString(ColorDialog1.Color.B)
     End Sub
@@ -154,7 +154,7 @@ Public Class preferences
 
     Private Function browseLien() As String
         atelier.OpenFileDialog1.InitialDirectory = atelier.CheminProjet.Text
-        atelier.OpenFileDialog1.ShowDialog()
+        If atelier.OpenFileDialog1.ShowDialog() <> DialogResult.OK Then atelier.OpenFileDialog1.FileName = ""
         ' SafeFileName is empty when no file was chosen, and the caller then gets "".
         If Not atelier.OpenFileDialog1.SafeFileName = "" Then
             Dim chemin As String
@@ -173,7 +173,8 @@ Public Class preferences
 
     ''' <summary>
     ''' Counts the backslashes left in Page once chemin is removed from it, and returns one "../"
-    ''' per backslash. Page must equal the project path exactly, otherwise the result is "?".
+    ''' per backslash; a chemin inside Page gives the rest of chemin, with "/". Page must equal the
+    ''' project path exactly, otherwise the result is "?".
     ''' </summary>
     Function LienPage(ByRef chemin As String, ByRef Page As String) As String
         'Donne le lien relatif à partir d'un chemin de page
@@ -181,6 +182,7 @@ Public Class preferences
         Dim i, niveau, longt As Integer
         resultat = ""
         If Microsoft.VisualBasic.Left(Page, Len(Page)) = atelier.CheminProjet.Text Then
+            If Microsoft.VisualBasic.Left(chemin, Len(Page)) = Page Then Return Mid(chemin, Len(Page) + 1).Replace("\", "/")
             ' If chemin does not occur in Page, every backslash of Page is counted.
             s = Replace(Page, chemin, "")
             niveau = 0

@@ -48,7 +48,6 @@ Public Class AtelierTests
                    Assert.Equal({"vacances", "vacances.htm", "vacances"}, {Forms.preferences.SaisieNom.Text, Forms.preferences.NomFichier.Text, Forms.preferences.TextTitre.Text})
                    fenetre.getPreferences.PerformClick()
                    Assert.True(Forms.preferences.Visible)
-                   fenetre.FolderBrowserDialog1.SelectedPath = ""
                    Dim vus = Repondre(Annuler)
                    fenetre.newProject.PerformClick()
                    Assert.Equal("", fenetre.CheminProjet.Text)
@@ -108,13 +107,14 @@ Public Class AtelierTests
     ''' moves forward to the end of a folder (vacances), stays at a folder change (v3 gone) and
     ''' gives one page when the end of the list is reached (p1 gone); three pages (5 x 624 kB)
     ''' give two when the first page takes vacances whole, and one (3 x 1 MB) when it takes
-    ''' every photo.</summary>
+    ''' every photo; five pages (5 x 960 kB) give two when vacances runs past a page's share.</summary>
     <Theory>
     <InlineData("", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg|vacances/plage/p1.jpg")>
     <InlineData("vacances/v3.jpg", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg|vacances/plage/p1.jpg")>
     <InlineData("vacances/plage/p1.jpg", 1000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg")>
     <InlineData("", 1300, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg|vacances/plage/p1.jpg")>
     <InlineData("noel/n1.png vacances/plage/p1.jpg", 2100, "vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg")>
+    <InlineData("", 2000, "noel/n1.png vacances/v1.jpg vacances/v2.jpg vacances/v3.jpg|vacances/plage/p1.jpg")>
     Public Sub HeavyThumbnailsSplitThePagesBetweenFolders(ByVal retire As String, ByVal hauteur As Integer, ByVal pages As String)
         Lancer(Sub()
                    Dim racine = Projet(2, hauteur)
@@ -177,8 +177,11 @@ Public Class AtelierTests
                    Projet()
                    Dim fenetre = Forms.atelier
                    fenetre.RadioButton1.PerformClick()
+                   Dim vus = Repondre(Annuler)
+                   fenetre.RadioButton3.PerformClick()
+                   Assert.Equal(langue.Message10, vus(1))
                    fenetre.FolderBrowserDialog1.SelectedPath = "/proc"
-                   Dim vus = Repondre()
+                   vus = Repondre()
                    fenetre.RadioButton3.PerformClick()
                    Assert.Equal({"Browse For Folder", langue.Message37}, vus)
                    Assert.Equal({"1", ""}, {CStr(fenetre.choixOrganisation), fenetre.userFolder.Text})

@@ -41,6 +41,10 @@ Public Class PreferencesTests
                        Repondre()
                        Cliquer(pastille)
                        Assert.Equal(p.ColorDialog1.Color.ToArgb(), pastille.BackColor.ToArgb())
+                       p.ColorDialog1.Color = Color.Black
+                       Repondre(Annuler)
+                       Cliquer(pastille)
+                       Assert.Equal(Color.FromArgb(rouge, 200, 10).ToArgb(), pastille.BackColor.ToArgb())
                    Next
                    Assert.Equal({p.Background.BackColor, p.Texte.BackColor}, {p.SetUser.BackColor, p.SetUser.ForeColor})
                    FairePage()
@@ -65,6 +69,16 @@ Public Class PreferencesTests
                    Repondre(Nothing, index)
                    p._ChercheLien_0.PerformClick()
                    Assert.Equal("../index.htm", p.LienIndex.Text)
+                   vus = Repondre(Nothing, Annuler)
+                   p._ChercheLien_0.PerformClick()
+                   Assert.Equal({"", langue.Message10}, {p.LienIndex.Text, vus(2)})
+                   Dim sommaire = Directory.CreateDirectory(Path.Combine(racine, "pages")).FullName
+                   File.WriteAllText(Path.Combine(sommaire, "index.htm"), "")
+                   Repondre(Nothing, Path.Combine(sommaire, "index.htm"))
+                   p._ChercheLien_0.PerformClick()
+                   Assert.Equal("pages/index.htm", p.LienIndex.Text)
+                   Repondre(Nothing, index)
+                   p._ChercheLien_0.PerformClick()
                    p.TextTitre.Text = "Mes photos"
                    FairePage()
                    Dim html = Page(racine)
