@@ -22,7 +22,7 @@ Partial Class atelier
         File1.Pattern = "*.bmp;*.gif;*.exif;*.jpg;*.png;*.tiff;*.jpeg;*.tif"
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newProject.Click
+    Private Sub newProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newProject.Click
         Dim reponse As DialogResult = FolderBrowserDialog1.ShowDialog() 'FolderBrowserDialog 
         'déclaré comme variable globale dans WindowsForm 
         If reponse = DialogResult.OK And FolderBrowserDialog1.SelectedPath <> "" Then
@@ -63,7 +63,7 @@ Partial Class atelier
             MsgBox(langue.Message10)
         End If
     End Sub
-    Private Sub preferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getPreferences.Click
+    Private Sub getPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getPreferences.Click
         preferences.Show()
 
     End Sub
@@ -80,7 +80,7 @@ Partial Class atelier
         arretUrgent = True
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changerNom.Click
+    Private Sub changerNom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changerNom.Click
         ' Quand un chemin de répertoire existe on démande le nom de la page créée
         Dim nom As String = InputBox(langue.Message13, langue.Message14, langue.Message15)
         If (nom <> "") Then
@@ -159,11 +159,11 @@ Partial Class atelier
     End Sub
 
 
-    Private Sub MasquerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Masquer.Click
+    Private Sub Masquer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Masquer.Click
         Me.ListErreurs.Visible = False
     End Sub
 
-    Private Sub ReporterDansUnUnFichierToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reporter.Click
+    Private Sub Reporter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reporter.Click
         AtelierUtil.enregistreErreurs()
         MsgBox(langue.Message38 & " : " & CheminProjet.Text & "errorLog.txt")
 
