@@ -36,7 +36,7 @@ arretDemande:
     End Sub
     Private Sub FairePagesArchive()
         Dim indexExtreme As Integer
-        Dim nbcolonnes As Short
+        Dim nbColonnes As Short
         Dim indexFichiers As Integer
         Dim nbLignes As Short
         Dim j As Integer
@@ -45,24 +45,24 @@ arretDemande:
         Dim nomRepSuivant As String = ""
         Dim nomFichier As String
         Dim i As Integer
-        Dim manque As Integer
+        Dim largeurDisponible As Integer
         If atelier.arretUrgent = True Then Exit Sub
-        manque = preferences.SpaceWidth.Text
+        largeurDisponible = preferences.SpaceWidth.Text
         atelier.operation.Text = langue.Message22
         Application.DoEvents()
         TexteAnnonce = TexteAnnonce & langue.Message23 & LargeurMax & langue.Message24 & vbLf & vbCr
         ' This is how many thumbnail cells fit across SpaceWidth. For example, 800 / (150 + 1 +
         ' 2*2 + 5) = 800 / 160 = 5. SpaceWidth must leave room for at least one cell, or the
         ' division on the next line is by zero.
-        nbLignes = Int(manque / (LargeurMax + CShort(preferences.BorderSize.Text) + CShort(preferences.cell_padding.Text) * 2 + preferences.cell_spacing.Text))
+        nbColonnes = Int(largeurDisponible / (LargeurMax + CShort(preferences.BorderSize.Text) + CShort(preferences.cell_padding.Text) * 2 + preferences.cell_spacing.Text))
         ' This rounds up the file count divided by the number of cells per row. For example, 23
         ' files with 5 per row gives 5; 25 files gives exactly 5.
-        If Int(atelier.ListFichiers.Items.Count / nbLignes) = atelier.ListFichiers.Items.Count / nbLignes Then
-            nbcolonnes = Int(atelier.ListFichiers.Items.Count / nbLignes)
+        If Int(atelier.ListFichiers.Items.Count / nbColonnes) = atelier.ListFichiers.Items.Count / nbColonnes Then
+            nbLignes = Int(atelier.ListFichiers.Items.Count / nbColonnes)
         Else
-            nbcolonnes = Int(atelier.ListFichiers.Items.Count / nbLignes) + 1
+            nbLignes = Int(atelier.ListFichiers.Items.Count / nbColonnes) + 1
         End If
-        TexteAnnonce = TexteAnnonce & langue.Message25 & nbcolonnes & langue.Message26 & nbLignes & langue.Message27 & vbLf & vbCr
+        TexteAnnonce = TexteAnnonce & langue.Message25 & nbLignes & langue.Message26 & nbColonnes & langue.Message27 & vbLf & vbCr
 
         ' This is the starting guess of files per page. Assigning to an Integer rounds, so 100
         ' files on 3 pages gives 33.
@@ -128,7 +128,7 @@ arretDemande:
             ' fills IndexRep, and FaireLeThumb reads IndexRep(page) and IndexRep(page - 1) to
             ' choose which directories go on this page.
             faireSommaire(ipage)
-            FaireLeThumb(ipage, nbcolonnes, nbLignes)
+            FaireLeThumb(ipage, nbLignes, nbColonnes)
             FinFichier(ipage)
         Next
 
@@ -211,9 +211,9 @@ arretDemande:
 
     End Sub
     Public Sub FaireLeThumb(ByVal page As Integer, ByVal lignes As Short, ByVal colonnes As Short)
-        Dim nomCompletFichier As String
-        Dim ColonneActuelle As Integer
         Dim nomFichier As String
+        Dim ColonneActuelle As Integer
+        Dim nomRépertoire As String
         Dim textefichier As String
         Dim index As Integer
         Dim iDebutRep As Integer
@@ -246,7 +246,6 @@ arretDemande:
         atelier.operation.Text = langue.Message21 & page
         Application.DoEvents()
         ColonneActuelle = 0
-        index = 0
         atelier.ProgressBar.Maximum = atelier.ListTemp.Items.Count - 1
         atelier.ProgressBar.Minimum = 0
         ' Each directory gets a heading whose "signet" anchor matches the links built in
@@ -261,11 +260,11 @@ arretDemande:
             atelier.ListScript.Items.Add("    </td>")
 
 
-            nomFichier = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
+            nomRépertoire = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
             ' The trailing backslash is dropped so the directory can be compared with ListTemp
             ' entries, which are stored without one.
-            nomFichier = Left(nomFichier, Len(nomFichier) - 1)
-            If nomFichier = atelier.ListTemp.Items.Item(index) Then
+            nomRépertoire = Left(nomRépertoire, Len(nomRépertoire) - 1)
+            If nomRépertoire = atelier.ListTemp.Items.Item(index) Then
                 atelier.ListScript.Items.Add("    <td valign=""top"" align=""right"">")
                 atelier.ListScript.Items.Add("    </td>")
                 atelier.ListScript.Items.Add("  </tr>")
@@ -273,12 +272,10 @@ arretDemande:
                 atelier.ListScript.Items.Add("<table cellpadding=""" & preferences.cell_padding.Text & """ cellspacing=""" & preferences.cell_spacing.Text & """ border=""" & preferences.BorderSize.Text & """ width=""100%"">")
                 ' The files in ListFichiers are grouped by directory in the same order as
                 ' ListTemp, so the files of this directory follow one another from iDebutFichier.
-                While nomFichier = atelier.ListTemp.Items.Item(index)
+                While nomRépertoire = atelier.ListTemp.Items.Item(index)
                     If ColonneActuelle = 0 Then atelier.ListScript.Items.Add("  <tr>")
 
-                    nomCompletFichier = Rechercher_fichier(atelier.ListFichiers.Items(iDebutFichier))
-                    Dim chemin As String
-                    chemin = atelier.CheminProjet.Text
+                    nomFichier = Rechercher_fichier(atelier.ListFichiers.Items(iDebutFichier))
                     ' This is the picture path relative to the project, with backslashes changed
                     ' to slashes for use as a URL.
                     textefichier = Replace(Right(atelier.ListFichiers.Items(iDebutFichier), Len(atelier.ListFichiers.Items(iDebutFichier)) - Len(atelier.CheminProjet.Text)), "\", "/")
@@ -287,27 +284,27 @@ arretDemande:
                         Case 1
                             ' The thumbnail URL is the picture's relative URL with the file name
                             ' removed, followed by the thumbnail folder.
-                            chemin_miniature = Replace(textefichier, nomCompletFichier, "") & "Miniatures/"
+                            chemin_miniature = Replace(textefichier, nomFichier, "") & "Miniatures/"
                         Case 2
                             chemin_miniature = "Miniatures/"
                         Case 3
                             chemin_miniature = preferences.LienRepertoire(atelier.CheminProjet.Text, atelier.userFolder.Text)
                         Case 4
-                            chemin_miniature = Replace(textefichier, nomCompletFichier, "") & atelier.prefix.Text
+                            chemin_miniature = Replace(textefichier, nomFichier, "") & atelier.prefix.Text
                     End Select
 
                     atelier.ListScript.Items.Add("    <td valign = """ + preferences.V_align.Text + """  Align = """ + preferences.H_align.Text + """>")
                     atelier.ListScript.Items.Add("      <a href=""" + textefichier + """ target=""_blank"">")
-                    atelier.ListScript.Items.Add("      <img src=""" & chemin_miniature & nomCompletFichier & """ alt=""agrandir"" vspace="""" hspace="""">" & "</a><br>")
-                    If preferences.CheckNomFichier.Checked = True Then atelier.ListScript.Items.Add("      <small>" & nomCompletFichier & "</small><br>")
+                    atelier.ListScript.Items.Add("      <img src=""" & chemin_miniature & nomFichier & """ alt=""agrandir"" vspace="""" hspace="""">" & "</a><br>")
+                    If preferences.CheckNomFichier.Checked = True Then atelier.ListScript.Items.Add("      <small>" & nomFichier & "</small><br>")
                     If preferences.ChecktextePhoto.Checked = True Then
-                        afficherMiniature(nomFichier & "\" & nomCompletFichier, 212)
+                        afficherMiniature(nomRépertoire & "\" & nomFichier, 212)
                         atelier.PictureBox1.Visible = True
                         ' In caption mode, the user's input takes the place of the file name as
                         ' the caption text.
-                        nomCompletFichier = InputBox(langue.Message35, langue.Message36)
+                        nomFichier = InputBox(langue.Message35, langue.Message36)
                         atelier.PictureBox1.Visible = False
-                        atelier.ListScript.Items.Add("      <small>" & nomCompletFichier & "</small><br>")
+                        atelier.ListScript.Items.Add("      <small>" & nomFichier & "</small><br>")
                     End If
                     atelier.ListScript.Items.Add("    </td>")
                     iDebutFichier = iDebutFichier + 1
@@ -318,8 +315,8 @@ arretDemande:
                         ColonneActuelle = ColonneActuelle + 1
                     End If
                     If iDebutFichier < atelier.ListFichiers.Items.Count Then
-                        nomFichier = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
-                        nomFichier = Left(nomFichier, Len(nomFichier) - 1)
+                        nomRépertoire = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
+                        nomRépertoire = Left(nomRépertoire, Len(nomRépertoire) - 1)
                     Else
                         Exit While
                     End If
@@ -330,7 +327,7 @@ arretDemande:
             Else
                 ' The first remaining file does not belong to this directory, so the directory
                 ' gets a heading but no thumbnail table.
-                atelier.ListErreurs.Items.Add(langue.Message31 & " " & nomFichier)
+                atelier.ListErreurs.Items.Add(langue.Message31 & " " & nomRépertoire)
                 atelier.ListScript.Items.Add("    <td valign=""top"" align=""left"">")
                 atelier.ListScript.Items.Add("<br>" & langue.Message31)
                 atelier.ListScript.Items.Add("    </td>")
