@@ -342,7 +342,6 @@ arretDemande:
 
     End Sub
     Public Sub analyseMiniatures()
-        Dim texteType As String
         Dim cheminFichier As String
         Dim chemin_miniature As String
         Dim FichierLarge As Bitmap
@@ -381,9 +380,7 @@ arretDemande:
                             chemin_miniature = atelier.ListTemp.Items.Item(i).ToString & "\" & atelier.prefix.Text
                     End Select
 
-                    texteType = chemin_miniature
-
-                    cheminFichier = texteType & atelier.File1.Items(j).ToString
+                    cheminFichier = chemin_miniature & atelier.File1.Items(j).ToString
                     On Error Resume Next
                     FichierLarge = New Bitmap(Replace(cheminFichier, "\", IO.Path.DirectorySeparatorChar))
                     If Err.Number = 5 Then
@@ -395,7 +392,6 @@ arretDemande:
                     ' LargeurMax is the width of the widest thumbnail across the whole tree. It
                     ' sets how many cells fit in one row.
                     If FichierLarge.Width > LargeurMax Then LargeurMax = FichierLarge.Width
-                    texteType = atelier.ListTemp.Items.Item(i).ToString & "\" & atelier.File1.Items(j).ToString
                     atelier.ListFichiers.Items.Add(atelier.ListTemp.Items.Item(i).ToString & "\" & atelier.File1.Items(j).ToString)
                     nombre_fichiers = nombre_fichiers + 1
                     ' cheminFichier is the thumbnail path, so the page split is based on thumbnail
@@ -615,7 +611,7 @@ finScan:
         Dim orgFichier As String
         ' CheminProjet is expected to end with a backslash, because the name is appended directly.
         ' Every page, including a single one, is saved as NomPage_n.htm.
-        orgFichier = atelier.CheminProjet.Text & "" & atelier.NomPage.Text & "_" & page & ".htm"
+        orgFichier = atelier.CheminProjet.Text & atelier.NomPage.Text & "_" & page & ".htm"
         On Error GoTo erreurEcriture
         FileOpen(1, orgFichier, OpenMode.Output, OpenAccess.Write)
 
@@ -688,8 +684,7 @@ erreurEcriture:
         Loop
     End Function
     Public Sub enregistreErreurs()
-        Dim cheminErreurs As String = ""
-        cheminErreurs = atelier.CheminProjet.Text & "errorLog.txt"
+        Dim cheminErreurs As String = atelier.CheminProjet.Text & "errorLog.txt"
         FileOpen(1, cheminErreurs, OpenMode.Output, OpenAccess.Write)
         Dim index As Integer
         For index = 0 To atelier.ListErreurs.Items.Count - 1
@@ -715,7 +710,6 @@ erreurEcriture:
                 atelier.PictureBox1.Width = 234 * (larg / haut)
                 atelier.PictureBox1.Height = 234
             End If
-        Else
         End If
 
     End Sub

@@ -181,7 +181,7 @@ Public Class preferences
         Dim resultat, s, caractere As String
         Dim i, niveau, longt As Integer
         resultat = ""
-        If Microsoft.VisualBasic.Left(Page, Len(Page)) = atelier.CheminProjet.Text Then
+        If Page = atelier.CheminProjet.Text Then
             If Microsoft.VisualBasic.Left(chemin, Len(Page)) = Page Then Return Mid(chemin, Len(Page) + 1).Replace("\", "/")
             ' If chemin does not occur in Page, every backslash of Page is counted.
             s = Replace(Page, chemin, "")
