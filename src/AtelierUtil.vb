@@ -608,12 +608,12 @@ finScan:
 
     End Sub
     Public Sub EnregistreFichier(ByVal page As Integer)
-        Dim orgFichier As String
+        Dim cheminFichier As String
         ' CheminProjet is expected to end with a backslash, because the name is appended directly.
         ' Every page, including a single one, is saved as NomPage_n.htm.
-        orgFichier = atelier.CheminProjet.Text & atelier.NomPage.Text & "_" & page & ".htm"
+        cheminFichier = atelier.CheminProjet.Text & atelier.NomPage.Text & "_" & page & ".htm"
         On Error GoTo erreurEcriture
-        FileOpen(1, orgFichier, OpenMode.Output, OpenAccess.Write)
+        FileOpen(1, cheminFichier, OpenMode.Output, OpenAccess.Write)
 
         Dim index As Long
 
@@ -626,7 +626,7 @@ finScan:
         Exit Sub
 erreurEcriture:
         FileClose(1)
-        MsgBox(langue.Message30 & orgFichier)
+        MsgBox(langue.Message30 & cheminFichier)
     End Sub
     Public Sub restaureOrganisation()
         Select Case atelier.choixOrganisation

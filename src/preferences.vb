@@ -212,23 +212,23 @@ Public Class preferences
         Dim resultat As String = ""
         Dim i, niveau As Integer
         If Microsoft.VisualBasic.Left(cheminDuRépertoire, 2) = Microsoft.VisualBasic.Left(cheminDuProjet, 2) Then
-            Dim cRHabituel, cRBackslash As String
-            Dim cPHabituel, cPBackslash As String
-            cRHabituel = ""
-            cPHabituel = ""
+            Dim cRDebut, cRBackslash As String
+            Dim cPDebut, cPBackslash As String
+            cRDebut = ""
+            cPDebut = ""
             ' Strips the shared leading components one backslash-terminated segment at a time. It
             ' stops at the first segment that differs on either path.
             For i = 1 To Math.Max(cheminDuProjet.Length, cheminDuRépertoire.Length)
-                cRHabituel = Microsoft.VisualBasic.Left(cheminDuRépertoire, i)
-                cRBackslash = Microsoft.VisualBasic.Right(cRHabituel, 1)
-                cPHabituel = Microsoft.VisualBasic.Left(cheminDuProjet, i)
-                cPBackslash = Microsoft.VisualBasic.Right(cPHabituel, 1)
+                cRDebut = Microsoft.VisualBasic.Left(cheminDuRépertoire, i)
+                cRBackslash = Microsoft.VisualBasic.Right(cRDebut, 1)
+                cPDebut = Microsoft.VisualBasic.Left(cheminDuProjet, i)
+                cPBackslash = Microsoft.VisualBasic.Right(cPDebut, 1)
                 If cRBackslash = "\" Or cPBackslash = "\" Then
-                    If cRHabituel = cPHabituel Then ' Les 2 chemins sont identiques jusqu'à ce niveau
-                        cheminDuRépertoire = Microsoft.VisualBasic.Right(cheminDuRépertoire, cheminDuRépertoire.Length - cRHabituel.Length) 'On supprime le début du chemin relatif, identique au chemin du projet
-                        cheminDuProjet = Microsoft.VisualBasic.Right(cheminDuProjet, cheminDuProjet.Length - cPHabituel.Length)
-                        cRHabituel = ""
-                        cPHabituel = ""
+                    If cRDebut = cPDebut Then ' Les 2 chemins sont identiques jusqu'à ce niveau
+                        cheminDuRépertoire = Microsoft.VisualBasic.Right(cheminDuRépertoire, cheminDuRépertoire.Length - cRDebut.Length) 'On supprime le début du chemin relatif, identique au chemin du projet
+                        cheminDuProjet = Microsoft.VisualBasic.Right(cheminDuProjet, cheminDuProjet.Length - cPDebut.Length)
+                        cRDebut = ""
+                        cPDebut = ""
                         i = 1
                     Else : Exit For
                     End If
