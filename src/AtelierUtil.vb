@@ -260,10 +260,13 @@ arretDemande:
             atelier.ListScript.Items.Add("    </td>")
 
 
-            nomRépertoire = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
             ' The trailing backslash is dropped so the directory can be compared with ListTemp
-            ' entries, which are stored without one.
-            nomRépertoire = Left(nomRépertoire, Len(nomRépertoire) - 1)
+            ' entries, which are stored without one. Past the last file, none is left to compare.
+            nomRépertoire = ""
+            If iDebutFichier < atelier.ListFichiers.Items.Count Then
+                nomRépertoire = Rechercher_chemin(atelier.ListFichiers.Items(iDebutFichier))
+                nomRépertoire = Left(nomRépertoire, Len(nomRépertoire) - 1)
+            End If
             If nomRépertoire = atelier.ListTemp.Items.Item(index) Then
                 atelier.ListScript.Items.Add("    <td valign=""top"" align=""right"">")
                 atelier.ListScript.Items.Add("    </td>")
@@ -325,9 +328,9 @@ arretDemande:
                 If ColonneActuelle <> 0 Then atelier.ListScript.Items.Add("  </tr>")
                 atelier.ListScript.Items.Add("</table>")
             Else
-                ' The first remaining file does not belong to this directory, so the directory
-                ' gets a heading but no thumbnail table.
-                atelier.ListErreurs.Items.Add(langue.Message31 & " " & nomRépertoire)
+                ' The first remaining file, if any, does not belong to this directory, so the
+                ' directory gets a heading but no thumbnail table.
+                atelier.ListErreurs.Items.Add(langue.Message31 & " " & atelier.ListTemp.Items(index))
                 atelier.ListScript.Items.Add("    <td valign=""top"" align=""left"">")
                 atelier.ListScript.Items.Add("<br>" & langue.Message31)
                 atelier.ListScript.Items.Add("    </td>")

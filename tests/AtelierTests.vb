@@ -100,6 +100,12 @@ Public Class AtelierTests
                    Assert.Equal({"v2.jpg", "v3.jpg", langue.Message17}, fenetre.ListErreurs.Items.Cast(Of String))
                    Assert.True(fenetre.ListErreurs.Visible)
                    Assert.Equal({"5", "4"}, {fenetre.photoCount.Text, fenetre.fileCount.Text})
+                   ' The last folder's only thumbnail missing: the folder keeps its heading.
+                   File.Delete(Path.Combine(racine, "Miniatures", "p1.jpg"))
+                   FairePage()
+                   Assert.Equal({"v2.jpg", "v3.jpg", "p1.jpg", langue.Message17, langue.Message31 & " " & fenetre.CheminProjet.Text & "vacances\plage"}, fenetre.ListErreurs.Items.Cast(Of String))
+                   Dim html = Page(racine)
+                   Assert.Contains("<br>" & langue.Message31, html.Substring(html.IndexOf(">vacances\plage</p>")))
                End Sub)
     End Sub
 
